@@ -99,6 +99,7 @@ Partial Public Class frmMain
         '
         'PictureBox1
         '
+        Me.PictureBox1.ContextMenu = Me.ContextMenu1
         Me.PictureBox1.Image = Global.Fighter.My.Resources.Resources.sai11
         Me.PictureBox1.Location = New System.Drawing.Point(76, 55)
         Me.PictureBox1.Name = "PictureBox1"

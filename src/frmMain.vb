@@ -65,6 +65,7 @@ Public Class frmMain
         addPlanes(myRemainEnemies)
         myBackground.RefreshData()
         Me.BringToFront()
+        Me.Focus()
 
     End Sub
 
@@ -171,6 +172,7 @@ Public Class frmMain
             myRocket.Show()
             myBackground.RefreshData()
             Me.BringToFront()
+            Me.Focus()
 
         End If
 
@@ -197,6 +199,7 @@ Public Class frmMain
         ' Stopped while a tick runs so the modal dialogs below cannot let another tick start;
         ' Finally turns it back on.
         tmrMain.Enabled = False
+        tmrRocket.Enabled = False
 
         Try
             Dim p1X, p1Y, p2X, p2Y, rocketX2, rocketY2 As Single
@@ -260,6 +263,7 @@ Public Class frmMain
                                 ReStart()
                             End If
                             Me.BringToFront()
+                            Me.Focus()
                             ' The rocket is gone, so the other planes are skipped and the next
                             ' rocket is tested.
                             GoTo L1
@@ -283,11 +287,12 @@ L1:
             ReStart()
         Finally
             tmrMain.Enabled = True
+            tmrRocket.Enabled = True
         End Try
 
     End Sub
 
-    Private Sub PicHunter_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub PicHunter_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox1.MouseDown
         If e.Button = MouseButtons.Left Then
             myHunterX = e.X
             canMoveHunter = True
@@ -295,7 +300,7 @@ L1:
 
     End Sub
 
-    Private Sub PicHunter_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub PicHunter_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox1.MouseUp
         canMoveHunter = False
         If e.Button = MouseButtons.Left Then
             Call Shoot()
@@ -303,7 +308,7 @@ L1:
 
     End Sub
 
-    Private Sub PicHunter_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub PicHunter_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox1.MouseMove
         If canMoveHunter Then
             Me.Location = New Point(Me.Location.X + e.X - myHunterX, Me.Location.Y)
         End If
