@@ -45,20 +45,19 @@ Partial Class frmGameOver
         Me.btnOK.DialogResult = System.Windows.Forms.DialogResult.OK
         Me.btnOK.FlatStyle = System.Windows.Forms.FlatStyle.Popup
         Me.btnOK.Font = New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.btnOK.Location = New System.Drawing.Point(197, 137)
+        Me.btnOK.Location = New System.Drawing.Point(171, 86)
         Me.btnOK.Name = "btnOK"
         Me.btnOK.Size = New System.Drawing.Size(112, 42)
         Me.btnOK.TabIndex = 1
         Me.btnOK.TabStop = False
         Me.btnOK.Text = "جديد"
-        Me.btnOK.Visible = False
         '
         'btnExit
         '
         Me.btnExit.DialogResult = System.Windows.Forms.DialogResult.Cancel
         Me.btnExit.FlatStyle = System.Windows.Forms.FlatStyle.Popup
         Me.btnExit.Font = New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.btnExit.Location = New System.Drawing.Point(111, 86)
+        Me.btnExit.Location = New System.Drawing.Point(55, 86)
         Me.btnExit.Name = "btnExit"
         Me.btnExit.Size = New System.Drawing.Size(112, 42)
         Me.btnExit.TabIndex = 2

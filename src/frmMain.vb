@@ -199,7 +199,6 @@ Public Class frmMain
         ' Stopped while a tick runs so the modal dialogs below cannot let another tick start;
         ' Finally turns it back on.
         tmrMain.Enabled = False
-        tmrRocket.Enabled = False
 
         Try
             Dim p1X, p1Y, p2X, p2Y, rocketX2, rocketY2 As Single
@@ -232,7 +231,6 @@ Public Class frmMain
                             myLevelScore += Int((myMaxHeight - p2Y) / myMaxHeight * 50) * 20
                             ExplodeIndex += 1
                             myExplode = New frmExplode
-                            Application.DoEvents()
                             myExplode.Top = myPlane.Location.Y
                             myExplode.Left = myPlane.Location.X
                             myExplode.Tag = "X" & ExplodeIndex
@@ -287,7 +285,6 @@ L1:
             ReStart()
         Finally
             tmrMain.Enabled = True
-            tmrRocket.Enabled = True
         End Try
 
     End Sub
