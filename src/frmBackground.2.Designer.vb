@@ -1,3 +1,4 @@
+Namespace Portuguese
 Partial Class frmBackground
     Inherits System.Windows.Forms.Form
 
@@ -12,6 +13,13 @@ Partial Class frmBackground
     End Sub
 
     'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+    Friend WithEvents lblLeft As System.Windows.Forms.Label
+    Friend WithEvents lblEnemy As System.Windows.Forms.Label
+    Friend WithEvents lblMissiles As System.Windows.Forms.Label
+    Friend WithEvents lblSpeed As System.Windows.Forms.Label
+    Friend WithEvents lblLevel As System.Windows.Forms.Label
+    Friend WithEvents lblScore As System.Windows.Forms.Label
 
     'NOTE: The following procedure is required by the Windows Form Designer
     'It can be modified using the Windows Form Designer.
@@ -148,3 +156,5 @@ Partial Class frmBackground
     End Sub
 
 End Class
+
+End Namespace

@@ -1,3 +1,4 @@
+Namespace Portuguese
 Public Class frmBackground
 
     Public Sub New()
@@ -72,3 +73,5 @@ Public Class frmBackground
         canMove = False
     End Sub
 End Class
+
+End Namespace

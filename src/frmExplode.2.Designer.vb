@@ -1,3 +1,4 @@
+Namespace Portuguese
 Partial Class frmExplode
     Inherits System.Windows.Forms.Form
 
@@ -12,6 +13,9 @@ Partial Class frmExplode
 	End Sub
 
 	'Required by the Windows Form Designer
+	Private components As System.ComponentModel.IContainer
+	Friend WithEvents tmrExplode As System.Windows.Forms.Timer
+	Friend WithEvents picFire As System.Windows.Forms.PictureBox
 
 	'NOTE: The following procedure is required by the Windows Form Designer
 	'It can be modified using the Windows Form Designer.  
@@ -55,3 +59,5 @@ Partial Class frmExplode
     End Sub
 
 End Class
+
+End Namespace

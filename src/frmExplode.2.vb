@@ -1,3 +1,4 @@
+Namespace Portuguese
 Public Class frmExplode
 
 	Public Sub New()
@@ -29,3 +30,5 @@ Public Class frmExplode
 	End Sub
 
 End Class
+
+End Namespace

@@ -1,3 +1,4 @@
+Namespace Portuguese
 Partial Class frmGameOver
     Inherits System.Windows.Forms.Form
 
@@ -12,6 +13,10 @@ Partial Class frmGameOver
 	End Sub
 
 	'Required by the Windows Form Designer
+	Private components As System.ComponentModel.IContainer
+	Friend WithEvents Label1 As System.Windows.Forms.Label
+	Friend WithEvents btnOK As System.Windows.Forms.Button
+	Friend WithEvents btnExit As System.Windows.Forms.Button
 
 	'NOTE: The following procedure is required by the Windows Form Designer
 	'It can be modified using the Windows Form Designer.
@@ -77,3 +82,5 @@ Partial Class frmGameOver
     End Sub
 
 End Class
+
+End Namespace

@@ -1,3 +1,4 @@
+Namespace Portuguese
 Public Class frmGameOver
 
 	Public Sub New()
@@ -23,3 +24,5 @@ Public Class frmGameOver
 
     End Sub
 End Class
+
+End Namespace
