@@ -4,7 +4,7 @@ Partial Public Class frmMain
     Friend WithEvents tmrMain As System.Windows.Forms.Timer
     Friend WithEvents NotifyIcon As System.Windows.Forms.NotifyIcon
     Friend WithEvents tmrRocket As System.Windows.Forms.Timer
-    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents PicHunter As System.Windows.Forms.PictureBox
     Friend WithEvents tmrPlane As System.Windows.Forms.Timer
     Friend WithEvents ContextMenu1 As System.Windows.Forms.ContextMenu
     Friend WithEvents mnuRestart As System.Windows.Forms.MenuItem
@@ -42,8 +42,8 @@ Partial Public Class frmMain
         Me.tmrMain = New System.Windows.Forms.Timer(Me.components)
         Me.tmrRocket = New System.Windows.Forms.Timer(Me.components)
         Me.tmrPlane = New System.Windows.Forms.Timer(Me.components)
-        Me.PictureBox1 = New System.Windows.Forms.PictureBox
-        CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.PicHunter = New System.Windows.Forms.PictureBox
+        CType(Me.PicHunter, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
         'NotifyIcon
@@ -97,22 +97,22 @@ Partial Public Class frmMain
         '
         Me.tmrPlane.Enabled = True
         '
-        'PictureBox1
+        'PicHunter
         '
-        Me.PictureBox1.ContextMenu = Me.ContextMenu1
-        Me.PictureBox1.Image = Global.Fighter.My.Resources.Resources.sai11
-        Me.PictureBox1.Location = New System.Drawing.Point(76, 55)
-        Me.PictureBox1.Name = "PictureBox1"
-        Me.PictureBox1.Size = New System.Drawing.Size(274, 136)
-        Me.PictureBox1.TabIndex = 0
-        Me.PictureBox1.TabStop = False
+        Me.PicHunter.ContextMenu = Me.ContextMenu1
+        Me.PicHunter.Image = Global.Fighter.My.Resources.Resources.sai11
+        Me.PicHunter.Location = New System.Drawing.Point(76, 55)
+        Me.PicHunter.Name = "PicHunter"
+        Me.PicHunter.Size = New System.Drawing.Size(274, 136)
+        Me.PicHunter.TabIndex = 0
+        Me.PicHunter.TabStop = False
         '
         'frmMain
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(7, 17)
         Me.BackColor = System.Drawing.Color.White
         Me.ClientSize = New System.Drawing.Size(451, 208)
-        Me.Controls.Add(Me.PictureBox1)
+        Me.Controls.Add(Me.PicHunter)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.KeyPreview = True
@@ -123,7 +123,7 @@ Partial Public Class frmMain
         Me.Text = "Fighter"
         Me.TopMost = True
         Me.TransparencyKey = System.Drawing.Color.White
-        CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PicHunter, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
 
     End Sub

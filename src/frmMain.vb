@@ -289,7 +289,7 @@ L1:
 
     End Sub
 
-    Private Sub PicHunter_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox1.MouseDown
+    Private Sub PicHunter_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PicHunter.MouseDown
         If e.Button = MouseButtons.Left Then
             myHunterX = e.X
             canMoveHunter = True
@@ -297,7 +297,7 @@ L1:
 
     End Sub
 
-    Private Sub PicHunter_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox1.MouseUp
+    Private Sub PicHunter_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PicHunter.MouseUp
         canMoveHunter = False
         If e.Button = MouseButtons.Left Then
             Call Shoot()
@@ -305,7 +305,7 @@ L1:
 
     End Sub
 
-    Private Sub PicHunter_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox1.MouseMove
+    Private Sub PicHunter_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PicHunter.MouseMove
         If canMoveHunter Then
             Me.Location = New Point(Me.Location.X + e.X - myHunterX, Me.Location.Y)
         End If

@@ -86,7 +86,7 @@ Module Program
         Key(Keys.Right)
         Key(Keys.Right)
         Check(Launcher.Left = 212, "after Right: " & Launcher.Left)
-        Dim picture = DirectCast(GetM(Launcher, "PictureBox1"), Control)
+        Dim picture = DirectCast(GetM(Launcher, "PicHunter"), Control)
         Raise(picture, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 10, 10, 0))
         Raise(picture, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 0, 40, 10, 0))
         Check(Launcher.Left = 242, "after drag: " & Launcher.Left)
@@ -107,7 +107,7 @@ Module Program
         Fresh(1)
         Key(Keys.Space)
         Key(Keys.ControlKey)
-        Raise(GetM(Launcher, "PictureBox1"), "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 10, 10, 0))
+        Raise(GetM(Launcher, "PicHunter"), "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 10, 10, 0))
         Check(Rockets().Count = 3 AndAlso Field("myTotalRockets") = 67, "rockets " & Rockets().Count & ", left " & Field("myTotalRockets"))
         Check(Label("lblMissiles").Text.EndsWith(" 67"), "panel: " & Label("lblMissiles").Text)
         Dim first As Form = Rockets()(1), second As Form = Rockets()(2)
@@ -203,7 +203,7 @@ Module Program
 
     Sub Menu()
         Fresh(1)
-        Dim picture = DirectCast(GetM(Launcher, "PictureBox1"), Control)
+        Dim picture = DirectCast(GetM(Launcher, "PicHunter"), Control)
         Dim restart = DirectCast(GetM(Launcher, "mnuRestart"), MenuItem), sound = DirectCast(GetM(Launcher, "mnuSound"), MenuItem)
         Check(picture.ContextMenu IsNot Nothing AndAlso picture.ContextMenu.MenuItems.Contains(restart), "no menu on the launcher")
         Field("myTotalRockets") = 3
