@@ -202,12 +202,12 @@ Public Class frmMain
 
         Try
             Dim p1X, p1Y, p2X, p2Y, rocketX2, rocketY2 As Single
-            For Each myOldButton As Control In myExplodesCollection
+            For Each myOldExplode As Control In myExplodesCollection
                 ' An explosion form is disposed once its Text has become "End"; new ones start as
                 ' "OK".
-                If myOldButton.Text = "End" Then
-                    myExplodesCollection.Remove(myOldButton.Tag)
-                    myOldButton.Dispose()
+                If myOldExplode.Text = "End" Then
+                    myExplodesCollection.Remove(myOldExplode.Tag)
+                    myOldExplode.Dispose()
                 End If
 
             Next
