@@ -20,7 +20,6 @@ Public Class frmBackground
         lblLevel.Text = "Nível : " & myLevel
         lblEnemy.Text = "Inimigos : " & myEnemies
         lblMissiles.Text = "Mísseis : " & myTotalRockets
-        lblMissiles.Text = "Mísseis : " & myTotalRockets
         lblSpeed.Text = "Veloc. : " & mySpeed
         lblScore.Text = "Placar : " & (myTotalScore + myLevelScore)
     End Sub

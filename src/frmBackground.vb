@@ -19,7 +19,6 @@ Public Class frmBackground
         lblLevel.Text = "المستوى : " & myLevel
         lblEnemy.Text = "الأعداء : " & myEnemies
         lblMissiles.Text = "القذائف : " & myTotalRockets
-        lblMissiles.Text = "القذائف : " & myTotalRockets
         lblSpeed.Text = "السرعة : " & mySpeed
         ' + binds tighter than &, so the two scores are summed before joining: 120 and 30 give
         ' "الدرجة : 150". lblSpeed starts hidden, so its text is not seen.
