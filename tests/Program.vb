@@ -1,5 +1,5 @@
-' Plays the jobs of shared/JOBS.md on the forms that the program itself creates, in this process,
-' through the handlers that the game calls. Prints one line a test, then "N passed, N failed".
+' Plays the game on the forms that the program itself creates, in this process, through the
+' handlers that the game calls. Prints one line a test, then "N passed, N failed".
 Module Program
     Const All As BindingFlags = BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.Static
     ReadOnly Game As Assembly = GetType(Fighter.frmMain).Assembly
@@ -11,25 +11,25 @@ Module Program
     <STAThread>
     Function Main(args As String()) As Integer
         If args.Length = 2 AndAlso args(0) = "end" Then Return EndBy(args(1))
-        Test("1 start: level dialog, then the status panel and five planes", AddressOf StartsTheGame)
+        Test("start: level dialog, then the status panel and five planes", AddressOf StartsTheGame)
         If Launcher Is Nothing Then Return 1
         AddHandler AppDomain.CurrentDomain.ProcessExit, Sub() If Not finished Then Console.WriteLine("FAIL the program ended during a test") : Process.GetCurrentProcess().Kill()
-        Test("2 planes fly sideways by type, fall by speed and grow", AddressOf PlanesFly)
-        Test("2 planes: size held at 200, re-entry above the screen from their own side", AddressOf PlanesReenter)
-        Test("3 arrows move the launcher 12 px, a left-button drag moves it", AddressOf LauncherMoves)
-        Test("3 launcher kept half on screen at both edges", AddressOf LauncherEdges)
-        Test("4 Space, Ctrl and a mouse release fire from alternate sides; rockets rise and go", AddressOf Shoots)
-        Test("4 no shot with no rockets left", AddressOf NoRocketsNoShot)
-        Test("5 a hit explodes the plane, scores, brings in a waiting plane; the explosion ends", AddressOf Hits)
-        Test("5 hit box: middle half of the plane, 10 px above it, not near the top", AddressOf HitBoxEdges)
-        Test("6 level clear adds the bonus, shows level 2 and starts it", AddressOf ClearsLevel)
-        Test("7 game over: OK replays the level, Exit ends the program", AddressOf GameOver)
-        Test("7 no game over while a rocket is in flight", AddressOf NoGameOverInFlight)
-        Test("8 Up/Down change the speed by 10 within 200..800", AddressOf Speed)
-        Test("9 menu on the launcher: Restart, Sound, Exit", AddressOf Menu)
-        Test("10 Escape ends the program", Sub() Check(EndsProgram("escape"), "still running"))
-        Test("11 status panel figures, drag by lblLeft and lblLevel, Exit label", AddressOf StatusPanel)
-        Test("12 sounds for a shot and a hit while Sound is on, none when off", AddressOf Sounds)
+        Test("planes fly sideways by type, fall by speed and grow", AddressOf PlanesFly)
+        Test("planes: size held at 200, re-entry above the screen from their own side", AddressOf PlanesReenter)
+        Test("arrows move the launcher 12 px, a left-button drag moves it", AddressOf LauncherMoves)
+        Test("launcher kept half on screen at both edges", AddressOf LauncherEdges)
+        Test("Space, Ctrl and a mouse release fire from alternate sides; rockets rise and go", AddressOf Shoots)
+        Test("no shot with no rockets left", AddressOf NoRocketsNoShot)
+        Test("a hit explodes the plane, scores, brings in a waiting plane; the explosion ends", AddressOf Hits)
+        Test("hit box: middle half of the plane, 10 px above it, not near the top", AddressOf HitBoxEdges)
+        Test("level clear adds the bonus, shows level 2 and starts it", AddressOf ClearsLevel)
+        Test("game over: OK replays the level, Exit ends the program", AddressOf GameOver)
+        Test("no game over while a rocket is in flight", AddressOf NoGameOverInFlight)
+        Test("Up/Down change the speed by 10 within 200..800", AddressOf Speed)
+        Test("menu on the launcher: Restart, Sound, Exit", AddressOf Menu)
+        Test("Escape ends the program", Sub() Check(EndsProgram("escape"), "still running"))
+        Test("status panel figures, drag by lblLeft and lblLevel, Exit label", AddressOf StatusPanel)
+        Test("sounds for a shot and a hit while Sound is on, none when off", AddressOf Sounds)
         finished = True
         Console.WriteLine(passed & " passed, " & failed & " failed")
         Return If(failed > 0, 1, 0)
